@@ -84,6 +84,7 @@ Partial Class FormMainNC2
         Me.LblTani1 = New System.Windows.Forms.Label()
         Me.btnTime = New System.Windows.Forms.Button()
         Me.btnColor = New System.Windows.Forms.Button()
+        Me.btnSet = New System.Windows.Forms.Button()
         Me.選択 = New System.Windows.Forms.DataGridViewCheckBoxColumn()
         Me.ファイル名 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.加工時間 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -508,6 +509,17 @@ Partial Class FormMainNC2
         Me.btnColor.Text = "色の設定"
         Me.btnColor.UseVisualStyleBackColor = True
         '
+        'btnSet
+        '
+        Me.btnSet.Font = New System.Drawing.Font("MS UI Gothic", 11.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
+        Me.btnSet.Location = New System.Drawing.Point(740, 35)
+        Me.btnSet.Margin = New System.Windows.Forms.Padding(4)
+        Me.btnSet.Name = "btnSet"
+        Me.btnSet.Size = New System.Drawing.Size(107, 30)
+        Me.btnSet.TabIndex = 197
+        Me.btnSet.Text = "設定"
+        Me.btnSet.UseVisualStyleBackColor = True
+        '
         '選択
         '
         Me.選択.HeaderText = "選択"
@@ -622,6 +634,7 @@ Partial Class FormMainNC2
         Me.AutoScroll = True
         Me.BackColor = System.Drawing.Color.NavajoWhite
         Me.ClientSize = New System.Drawing.Size(1007, 677)
+        Me.Controls.Add(Me.btnSet)
         Me.Controls.Add(Me.btnColor)
         Me.Controls.Add(Me.btnTime)
         Me.Controls.Add(Me.GroupBox2)
@@ -688,6 +701,7 @@ Partial Class FormMainNC2
     Friend WithEvents DataGridViewTextBoxColumn10 As Global.System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn11 As Global.System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents btnColor As System.Windows.Forms.Button
+    Friend WithEvents btnSet As System.Windows.Forms.Button
     Friend WithEvents 選択 As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents ファイル名 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents 加工時間 As System.Windows.Forms.DataGridViewTextBoxColumn

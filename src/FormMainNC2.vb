@@ -195,6 +195,7 @@ Public Class FormMainNC2
                 Label4.Text = "Read Folder"
                 Label1.Text = "Total of Select files"
                 btnColor.Text = "Set Color"
+                btnSet.Text = "Setting"
                 btnSelect.Text = "FILE SELECT"
                 btnSelectAll.Text = "All Select"
                 btnNoSelect.Text = "No Select"
@@ -245,10 +246,10 @@ Public Class FormMainNC2
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             DataGridView1.Rows.Clear()
             For Each file In OpenFileDialog1.FileNames
-                ' InStrRev is 1-based, so Substring(index2) starts just after the last "\". For
-                ' "C:\NC\A.nc", index2 = 6, the name is "A.nc" and the folder is Substring(0, 5) =
-                ' "C:\NC".
-                index2 = InStrRev(file, "\")
+                ' InStrRev is 1-based, so Substring(index2) starts just after the last directory
+                ' separator ("\" on Windows). For "C:\NC\A.nc", index2 = 6, the name is "A.nc" and
+                ' the folder is Substring(0, 5) = "C:\NC".
+                index2 = InStrRev(file, IO.Path.DirectorySeparatorChar)
                 file1 = file.Substring(index2)
                 ' A multi-selection comes from one dialog folder, so the first file is enough.
                 If (j = 0) Then
@@ -332,7 +333,7 @@ Public Class FormMainNC2
                 Else
                     MessageBox.Show("加工時間が計算できません。", "確認")
                 End If
-                DataGridView2.Item(2, a).Value = "** ??? **"
+                str3 = "** ??? **"
             Else
                 KTime(a) = NcTime
                 ' Example: NcTime = 3725.4 s gives c = 1 and d = 125.4, then b = 2 and sec = 5,
@@ -630,7 +631,7 @@ Public Class FormMainNC2
 
         NcFile = DataGridView1.CurrentRow.Cells(1).Value
         Edicom = UseEditor & " " & Chr(34) & _
-            DirName & "\" & NcFile & Chr(34) & " "
+            DirName & IO.Path.DirectorySeparatorChar & NcFile & Chr(34) & " "
         ' The path is quoted so spaces in folder or file names stay one argument. Shell does not
         ' wait for the editor.
         Shell(Edicom, AppWinStyle.NormalFocus, False)
@@ -909,6 +910,19 @@ Public Class FormMainNC2
 
         Dim Fform As FormColor
         Fform = New FormColor()
+
+        Fform.ShowDialog()
+
+
+    End Sub
+
+    Private Sub btnSet_Click( _
+            ByVal sender As System.Object, _
+            ByVal e As System.EventArgs) _
+            Handles btnSet.Click
+
+        Dim Fform As FormSet
+        Fform = New FormSet()
 
         Fform.ShowDialog()
 

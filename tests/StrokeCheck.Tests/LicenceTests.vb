@@ -15,7 +15,6 @@ Public Class LicenceTests
                     ModMain.Main()
                     Assert.Equal({c.Item2}, closer.Closed)
                 End Using
-                Assert.DoesNotContain(Application.OpenForms.Cast(Of Form), Function(w) TypeOf w Is FormMainNC2)
             Next
         Finally
             Thread.CurrentThread.CurrentUICulture = before

@@ -1,12 +1,6 @@
 Imports StrokeCheck
 
 Public Class MainWindowTests
-    ' a.nc: rapids 0.3 s + 0.33 s, feeds 55 mm + 100 mm at F100 = 93 s, 93.63 s in all.
-    Private Const FileA As String = "%" & vbLf & "O0001" & vbLf & "N1 G90 G00 X0. Y0. Z50." & vbLf &
-        "G01 Z-5. F100" & vbLf & "X100." & vbLf & "G00 Z50." & vbLf & "%"
-    ' b.nc: rapid 0.12 s, feeds 10 mm + 30 mm at F200 = 12 s, 12.12 s in all.
-    Private Const FileB As String = "G00 X-20. Y10. Z10." & vbLf & "G01 Z0. F200" & vbLf & "Y40." & vbLf
-
     <Fact>
     Public Sub Start_ShowsEachFileAndTheTickedTotal()
         Dim f As FormMainNC2 = OpenMain()
@@ -36,10 +30,11 @@ Public Class MainWindowTests
         f.DataGridView1.CurrentCell = f.DataGridView1.Item(1, 0)
         Dim shown As String = ""
         Using closer As New ModalCloser(
-            Sub(w)
+            Function(w)
                 Dim t As FormNcTime = CType(w, FormNcTime)
                 shown = String.Join("|", t.LblFile.Text, t.LblTime.Text, t.LblG00.Text, t.LblG01.Text)
-            End Sub)
+                Return False
+            End Function)
             f.btnTime.PerformClick()
         End Using
         Assert.Equal("a.nc|00H 01M 34S |00H 00M 01S |00H 01M 33S ", shown)
