@@ -334,6 +334,7 @@ Public Class FormMainNC2
                     MessageBox.Show("加工時間が計算できません。", "確認")
                 End If
                 str3 = "** ??? **"
+                KTime(a) = 0.0#
             Else
                 KTime(a) = NcTime
                 ' Example: NcTime = 3725.4 s gives c = 1 and d = 125.4, then b = 2 and sec = 5,

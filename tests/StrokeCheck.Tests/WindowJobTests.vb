@@ -75,13 +75,18 @@ Public Class WindowJobTests
     <Fact>
     Public Sub Start_MarksTheFileWhoseTimeCantBeWorkedOut()
         Dim f As FormMainNC2 = OpenMain()
-        ListFiles(f, NcFolder("a.nc", FileA, "b.nc", FileB, "c.nc", "G01 X5."), "a.nc", "b.nc", "c.nc")
+        Dim dir As String = NcFolder("a.nc", FileA, "b.nc", FileB, "c.nc", "G01 X5. F100")
+        ListFiles(f, dir, "a.nc", "b.nc", "c.nc")
         Using closer As New ModalCloser()
             f.btnExe.PerformClick()
-            Assert.Equal({"Can't calculate time.", "Finished !"}, closer.Closed)
+            ' c.nc's feed move now comes before any F: a second START must not keep its earlier time.
+            File.WriteAllText(Path.Combine(dir, "c.nc"), "G01 X5.")
+            f.btnExe.PerformClick()
+            Assert.Equal({"Finished !", "Can't calculate time.", "Finished !"}, closer.Closed)
         End Using
         Assert.Equal({"00H 01M 34S ", "00H 00M 12S ", "** ??? **"}, {0, 1, 2}.Select(Function(a) CStr(f.DataGridView1.Item(2, a).Value)))
         Assert.Equal("0 5 5", Cells(f.DataGridView1, 2, 6, 8))
+        Assert.Equal("Selected Sum 00H 01M 46S ", Cells(f.DataGridView2, 0, 0, 1))
         f.Dispose()
     End Sub
 
