@@ -53,9 +53,9 @@ Public Class FormColor
     End Sub
 
     Private Sub DataGridView1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DataGridView1.CellClick
-        Dim RowIndex As Integer = DataGridView1.CurrentCell.RowIndex
+        Dim RowIndex As Integer = e.RowIndex
 
-        If DataGridView1.CurrentCell.ColumnIndex = 1 Then    'データグリッドビュー 1 列目を Click したら色ダイアログを表示
+        If e.ColumnIndex = 1 And RowIndex >= 0 Then    'データグリッドビュー 1 列目を Click したら色ダイアログを表示
             If ColorDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
                 ' Picking on the new-row line fills it and adds a row, keeping an empty line below
                 ' for the next colour.

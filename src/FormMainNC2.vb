@@ -261,6 +261,8 @@ Public Class FormMainNC2
                 DataGridView1.Rows.Add()
                 DataGridView1.Item(0, a).Value = True
                 DataGridView1.Item(1, a).Value = file1
+                ' A Z stroke of 0 marks the row as not calculated, so New Total asks for START.
+                Zstroke(a) = 0.0#
 
                 a = a + 1
 
@@ -337,16 +339,17 @@ Public Class FormMainNC2
                 KTime(a) = 0.0#
             Else
                 KTime(a) = NcTime
-                ' Example: NcTime = 3725.4 s gives c = 1 and d = 125.4, then b = 2 and sec = 5,
-                ' shown as "01H 02M 05S".
-                If (NcTime > 3600.0#) Then
-                    c = CInt(Fix(NcTime / 3600.0#))
-                    d = NcTime - (c * 3600.0#)
+                ' Whole seconds come first, so that 59.5 s carries into the minute. Example:
+                ' NcTime = 3725.4 s gives c = 1 and d = 125, then b = 2 and sec = 5, shown as
+                ' "01H 02M 05S".
+                If (CInt(NcTime) >= 3600) Then
+                    c = CInt(Fix(CInt(NcTime) / 3600.0#))
+                    d = CInt(NcTime) - (c * 3600.0#)
                 Else
                     c = 0
-                    d = NcTime
+                    d = CInt(NcTime)
                 End If
-                If (d > 60) Then
+                If (d >= 60) Then
                     b = CInt(Fix(d / 60))
                     sec = CInt(d - (b * 60))
                 Else
@@ -403,14 +406,14 @@ Public Class FormMainNC2
         XstrokeA = XmaxA - XminA
         YstrokeA = YmaxA - YminA
 
-        If (KTimeA > 3600.0#) Then
-            c = CInt(Fix(KTimeA / 3600.0#))
-            d = KTimeA - (c * 3600.0#)
+        If (CInt(KTimeA) >= 3600) Then
+            c = CInt(Fix(CInt(KTimeA) / 3600.0#))
+            d = CInt(KTimeA) - (c * 3600.0#)
         Else
             c = 0
-            d = KTimeA
+            d = CInt(KTimeA)
         End If
-        If (d > 60) Then
+        If (d >= 60) Then
             b = CInt(Fix(d / 60))
             sec = CInt(d - (b * 60))
         Else
@@ -744,14 +747,14 @@ Public Class FormMainNC2
         XstrokeA = XmaxA - XminA
         YstrokeA = YmaxA - YminA
 
-        If (KTimeA > 3600.0#) Then
-            c = CInt(Fix(KTimeA / 3600.0#))
-            d = KTimeA - (c * 3600.0#)
+        If (CInt(KTimeA) >= 3600) Then
+            c = CInt(Fix(CInt(KTimeA) / 3600.0#))
+            d = CInt(KTimeA) - (c * 3600.0#)
         Else
             c = 0
-            d = KTimeA
+            d = CInt(KTimeA)
         End If
-        If (d > 60) Then
+        If (d >= 60) Then
             b = CInt(Fix(d / 60))
             sec = CInt(d - (b * 60))
         Else

@@ -19,11 +19,13 @@ Public Class FormNcTime
         End If
     End Sub
 
-    ' The H/M/S form of the file grid, e.g. 3725.4 s gives "01H 02M 05S".
+    ' The H/M/S form of the file grid, e.g. 3725.4 s gives "01H 02M 05S". Whole seconds come
+    ' first, so that 59.5 s carries into the minute.
     Private Function HmsText(ByVal t As Double) As String
-        Dim c As Integer = If(t > 3600.0#, CInt(Fix(t / 3600.0#)), 0)
+        t = CInt(t)
+        Dim c As Integer = If(t >= 3600.0#, CInt(Fix(t / 3600.0#)), 0)
         Dim d As Double = t - c * 3600.0#
-        Dim b As Integer = If(d > 60, CInt(Fix(d / 60)), 0)
+        Dim b As Integer = If(d >= 60, CInt(Fix(d / 60)), 0)
         Dim sec As Integer = CInt(d - b * 60)
         If English Then
             Return Format(c, "00") & "H " & Format(b, "00") & "M " & Format(sec, "00") & "S "

@@ -15,8 +15,16 @@ Public Class FormSet
     End Sub
 
     Private Sub btnEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEnd.Click
-        ' CInt throws on empty or non-numeric text and rounds halves to even, e.g. "1500.5" gives
-        ' 1500.
+        ' CInt and CDbl throw on empty or non-numeric text, so nothing changes until every field is
+        ' a number. CInt rounds halves to even, e.g. "1500.5" gives 1500.
+        If Not (IsNumeric(txtFastX.Text) And IsNumeric(txtFastY.Text) And IsNumeric(txtFastZ.Text) And IsNumeric(txtG00.Text) And IsNumeric(txtG01.Text)) Then
+            If English Then
+                MsgBox("Enter a number in each speed and time revision.", MsgBoxStyle.OkOnly, "ERROR !")
+            Else
+                MsgBox("速度と補正時間には数値を入力してください。", MsgBoxStyle.OkOnly, "エラー！")
+            End If
+            Exit Sub
+        End If
         FastX = CInt(txtFastX.Text)
         FastY = CInt(txtFastY.Text)
         FastZ = CInt(txtFastZ.Text)

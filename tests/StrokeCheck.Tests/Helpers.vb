@@ -27,10 +27,13 @@ Friend Class ModalCloser
                 Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Closed.Add(If(text Is Nothing, f.GetType().Name, CStr(text.GetValue(f))))
                 f.BeginInvoke(Sub()
-                                  If act Is Nothing OrElse Not act(f) Then
-                                      f.Close()
-                                  End If
-                                  busy.Remove(f)
+                                  Try
+                                      If act Is Nothing OrElse Not act(f) Then
+                                          f.Close()
+                                      End If
+                                  Finally
+                                      busy.Remove(f)
+                                  End Try
                               End Sub)
             End Sub
         ticker.Start()

@@ -22,28 +22,35 @@ Public Class WindowJobTests
     End Sub
 
     <Fact>
-    Public Sub Settings_SetChangesTheNextStart_AMissingEditorKeepsTheWindowOpen()
+    Public Sub Settings_SetChangesTheNextStart_AnEmptyFieldOrAMissingEditorKeepsTheWindowOpen()
         Dim f As FormMainNC2 = OpenMain()
         Dim dir As String = NcFolder("a.nc", FileA)
         ListFiles(f, dir, "a.nc")
         Dim editor As String = Path.Combine(dir, "a.nc")
+        Dim speedsAfterEmptyField As String = ""
         Using closer As New ModalCloser(
             Function(w)
                 Dim s As FormSet = TryCast(w, FormSet)
                 If s Is Nothing Then
                     Return False
                 End If
-                s.txtEditor.Text = If(s.txtFastZ.Text = "1000", editor, Path.Combine(dir, "none"))
+                ' SET with the last field empty, then with a missing editor, then with both right.
+                Dim pass As String = s.txtG01.Text
+                If pass = "" Then
+                    speedsAfterEmptyField = String.Join(" ", FastZ, G00Hosei)
+                End If
+                s.txtEditor.Text = If(pass = "0.5", editor, Path.Combine(dir, "none"))
                 s.txtFastZ.Text = "1000"
                 s.txtG00.Text = "1"
-                s.txtG01.Text = "0.5"
+                s.txtG01.Text = If(pass = "0", "", "0.5")
                 s.btnEnd.PerformClick()
                 Return True
             End Function)
             f.btnSet.PerformClick()
             f.btnExe.PerformClick()
-            Assert.Equal({"FormSet", "There is  no Editor.", "FormSet", "Finished !"}, closer.Closed)
+            Assert.Equal({"FormSet", "Enter a number in each speed and time revision.", "FormSet", "There is  no Editor.", "FormSet", "Finished !"}, closer.Closed)
         End Using
+        Assert.Equal("10000 0", speedsAfterEmptyField)
         Assert.Equal(editor, UseEditor)
         ' Z rapids now take 3 s and 3.3 s, plus 1 s each; the feeds 93 s, plus 0.5 s each: 102.3 s.
         Assert.Equal("00H 01M 42S ", f.DataGridView1.Item(2, 0).Value)
