@@ -12,13 +12,12 @@ Public Class FormMainNC2
     Private Sub FormMainNC_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
         Try
 
-            Dim i As Integer
             Dim a As Integer
             Dim ws As String
 
             Dim Str1, Str2, Str3, Str4, Str5, Str6, Str7, Str8, Str9, Str10, Str11, Str12 As String
 
-            Dim sw As Object = New StreamWriter(Curdr & "\StrokeCheck.ini")
+            Dim sw As New StreamWriter(Curdr & "\StrokeCheck.ini")
             sw.WriteLine(txtDir.Text)
             If (rbn1.Checked = True) Then
                 sw.WriteLine("1")
@@ -73,8 +72,7 @@ Public Class FormMainNC2
             ' NcColor.ini holds one signed ARGB integer per line, NcColorNo lines in all.
             sw = New StreamWriter(Curdr & "\NcColor.ini")
             For a = 0 To NcColorNo - 1
-                i = NcColor(a).ToArgb()
-                sw.WriteLine(i.ToString())
+                sw.WriteLine(NcColor(a).ToArgb().ToString())
             Next
             sw.Close()
 
@@ -99,7 +97,7 @@ Public Class FormMainNC2
 
             Dim tmp As String
             Dim str() As String = Nothing
-            Dim a, ii As Integer
+            Dim a As Integer
 
             ' Both settings files live in the executable's folder.
             Curdr = System.Windows.Forms.Application.StartupPath
@@ -179,8 +177,7 @@ Public Class FormMainNC2
                     If (tmp Is Nothing) Then
                         Exit Do
                     End If
-                    ii = CInt(tmp)
-                    NcColor(a) = Color.FromArgb(ii)
+                    NcColor(a) = Color.FromArgb(CInt(tmp))
                     a = a + 1
                 Loop
                 NcColorNo = a
