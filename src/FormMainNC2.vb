@@ -232,8 +232,8 @@ Public Class FormMainNC2
     ''' first file.
     ''' </summary>
     Private Sub btnSelect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSelect.Click
-        Dim file, file1 As String
-        Dim a, index2 As Integer
+        Dim file, NcFile As String
+        Dim a, separatorIndex As Integer
         Dim j As Integer
 
         OpenFileDialog1.Filter = "All files (*.*)|*.*"
@@ -243,21 +243,21 @@ Public Class FormMainNC2
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
             DataGridView1.Rows.Clear()
             For Each file In OpenFileDialog1.FileNames
-                ' InStrRev is 1-based, so Substring(index2) starts just after the last directory
-                ' separator ("\" on Windows). For "C:\NC\A.nc", index2 = 6, the name is "A.nc" and
-                ' the folder is Substring(0, 5) = "C:\NC".
-                index2 = InStrRev(file, IO.Path.DirectorySeparatorChar)
-                file1 = file.Substring(index2)
+                ' InStrRev is 1-based, so Substring(separatorIndex) starts just after the last
+                ' directory separator ("\" on Windows). For "C:\NC\A.nc", separatorIndex = 6, the
+                ' name is "A.nc" and the folder is Substring(0, 5) = "C:\NC".
+                separatorIndex = InStrRev(file, IO.Path.DirectorySeparatorChar)
+                NcFile = file.Substring(separatorIndex)
                 ' A multi-selection comes from one dialog folder, so the first file is enough.
                 If (j = 0) Then
-                    txtDir.Text = file.Substring(0, index2 - 1)
+                    txtDir.Text = file.Substring(0, separatorIndex - 1)
                     DirName = txtDir.Text
 
                     j = 1
                 End If
                 DataGridView1.Rows.Add()
                 DataGridView1.Item(0, a).Value = True
-                DataGridView1.Item(1, a).Value = file1
+                DataGridView1.Item(1, a).Value = NcFile
                 ' A Z stroke of 0 marks the row as not calculated, so New Total asks for START.
                 Zstroke(a) = 0.0#
 
@@ -279,7 +279,7 @@ Public Class FormMainNC2
     ''' summary grid.
     ''' </summary>
     Private Sub btnExe_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExe.Click
-        Dim str3 As String = " "
+        Dim timeText As String = " "
         Dim a, b, c, sec As Integer
         Dim d As Double
         Dim DataN As String
@@ -332,7 +332,7 @@ Public Class FormMainNC2
                 Else
                     MessageBox.Show("加工時間が計算できません。", "確認")
                 End If
-                str3 = "** ??? **"
+                timeText = "** ??? **"
                 KTime(a) = 0.0#
             Else
                 KTime(a) = NcTime
@@ -354,12 +354,12 @@ Public Class FormMainNC2
                     sec = CInt(d)
                 End If
                 If (English) Then
-                    str3 = Format(c, "00") & "H " & Format(b, "00") & "M " & Format(sec, "00") & "S "
+                    timeText = Format(c, "00") & "H " & Format(b, "00") & "M " & Format(sec, "00") & "S "
                 Else
-                    str3 = Format(c, "00") & "時間" & Format(b, "00") & "分" & Format(sec, "00") & "秒"
+                    timeText = Format(c, "00") & "時間" & Format(b, "00") & "分" & Format(sec, "00") & "秒"
                 End If
             End If
-            DataGridView1.Item(2, a).Value = str3
+            DataGridView1.Item(2, a).Value = timeText
         Next
 
             ' The ±10000 start values assume every coordinate lies inside that range. With nothing
@@ -418,9 +418,9 @@ Public Class FormMainNC2
             sec = CInt(d)
         End If
         If (English) Then
-            str3 = Format(c, "00") & "H " & Format(b, "00") & "M " & Format(sec, "00") & "S "
+            timeText = Format(c, "00") & "H " & Format(b, "00") & "M " & Format(sec, "00") & "S "
         Else
-            str3 = Format(c, "00") & "時間" & Format(b, "00") & "分" & Format(sec, "00") & "秒"
+            timeText = Format(c, "00") & "時間" & Format(b, "00") & "分" & Format(sec, "00") & "秒"
         End If
 
         DataGridView2.Rows.Add()
@@ -429,7 +429,7 @@ Public Class FormMainNC2
         Else
             DataGridView2.Item(0, 0).Value = "選択の再合計"
         End If
-        DataGridView2.Item(1, 0).Value = str3
+        DataGridView2.Item(1, 0).Value = timeText
         DataGridView2.Item(2, 0).Value = Format(ZstrokeA, "0")
         DataGridView2.Item(3, 0).Value = Format(ZminA, "0")
         DataGridView2.Item(4, 0).Value = Format(ZmaxA, "0")
@@ -674,19 +674,19 @@ Public Class FormMainNC2
     ''' tick changes made since then are honoured.
     ''' </summary>
     Private Sub btnSum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSum.Click
-        Dim str3 As String = " "
+        Dim timeText As String = " "
         Dim a, b, c, sec As Integer
         Dim d As Double
         Dim s As Boolean
-        Dim b1 As String
+        Dim NcFile As String
 
 
         Num2 = DataGridView1.RowCount
 
         For a = 0 To Num2 - 1
             s = DataGridView1.Item(0, a).Value
-            b1 = DataGridView1.Item(1, a).Value
-            If (b1 = "") Then
+            NcFile = DataGridView1.Item(1, a).Value
+            If (NcFile = "") Then
                 Exit For
             End If
             ' Sentaku is refreshed here; the totals loop below reads it instead of the grid.
@@ -759,9 +759,9 @@ Public Class FormMainNC2
             sec = CInt(d)
         End If
         If (English) Then
-            str3 = Format(c, "00") & "H " & Format(b, "00") & "M " & Format(sec, "00") & "S "
+            timeText = Format(c, "00") & "H " & Format(b, "00") & "M " & Format(sec, "00") & "S "
         Else
-            str3 = Format(c, "00") & "時間" & Format(b, "00") & "分" & Format(sec, "00") & "秒"
+            timeText = Format(c, "00") & "時間" & Format(b, "00") & "分" & Format(sec, "00") & "秒"
         End If
 
         DataGridView2.Rows.Add()
@@ -770,7 +770,7 @@ Public Class FormMainNC2
         Else
             DataGridView2.Item(0, 0).Value = "選択の再合計"
         End If
-        DataGridView2.Item(1, 0).Value = str3
+        DataGridView2.Item(1, 0).Value = timeText
         DataGridView2.Item(2, 0).Value = Format(ZstrokeA, "0")
         DataGridView2.Item(3, 0).Value = Format(ZminA, "0")
         DataGridView2.Item(4, 0).Value = Format(ZmaxA, "0")
