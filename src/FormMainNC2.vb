@@ -926,6 +926,7 @@ Public Class FormMainNC2
         Fform = New FormSet()
 
         Fform.ShowDialog()
+        Fform.Dispose()
 
 
     End Sub
